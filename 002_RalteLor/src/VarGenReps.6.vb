@@ -207,7 +207,7 @@ Partial Module VarGenReps
                 dtAbiertas = drra.CopyToDataTable
             End If
             For Each drO As DataRow In dtAbiertas.Rows
-                strSel = "LastTransPointer = '" & drO("Pointer") & "' "
+                strSel = "LastTransPointer = '" & drO("RecPointerExt") & drO("RecPointer") & "' "
                 drra = dtOrderTransactions.Select(strSel)
                 For Each dr2 As DataRow In drra
                     If dr2("Void") = "V" Or dr2("St") = "0" Then
