@@ -16,12 +16,12 @@ Module Datos
 
     ''' <summary>
     ''' Queue strd: order 1001 of waiter 101, paid in cash (116, change 4), with a cancelled drink;
-    ''' order 1002 of waiter 102, open, with a courtesy line. Markers 98001/98002 give the types.
+    ''' order 1002 of waiter 102, open, with a corrected dessert and a courtesy line. Markers 98001/98002 give the types.
     ''' </summary>
     Public Sub EscribeDia(Optional ByVal strd As String = "1")
         Tabla("Emp", "numEmp,Short", {"101,ANA", "102,LUIS", "900,GERENTE"})
         Tabla("Tax", "TaxCode,Rate:d", {"1,16"})
-        Tabla("Plus", "PLU,Cat,Desc,Price:d", {"1    ,1,ALIMENTOS,0", "2    ,2,BEBIDAS,0", "10101,1,TACOS,40", "20101,2,REFRESCO,20", "94001,9,CORTESIA,0"})
+        Tabla("Plus", "PLU,Cat,Desc,Price:d", {"1    ,1,ALIMENTOS,0", "2    ,2,BEBIDAS,0", "10101,1,TACOS,40", "20101,2,REFRESCO,20", "30101,3,FLAN,40", "94001,9,CORTESIA,0"})
         Tabla("OrderRecs" & strd, "RecPointerExt,RecPointer,LastTransPointer,Order,Folio10,Date,Time,Location,PrimaryServer,Cashier,Tendered,Charges:d,Tax:d,Change:d,Guests:i,St",
               {"A,0001,A0001,1001,F01,121526,1300,1,101,101,1,116,16,4,2,1",
                "A,0002,A0002,1002,F02,121526,1400,1,102,, ,0,0,0,1,1"})
@@ -33,6 +33,7 @@ Module Datos
                "1001,91101,91101,EFECTIVO,1,116,0,101,101,, ,1, ,1,a,0,A0001,1300,121526,1",
                "1002,98002,98002,LLEVAR,1,0,0,102,102,, ,1, ,1,,0,A0002,1400,121526,1",
                "1002,7501,10101,TACOS,1,50,0,102,102,, ,1, ,1,,1,A0002,1405,121526,1",
+               "1002,7503,30101,FLAN,1,40,0,102,102,900,V,1, , ,,1,A0002,1408,121526,1",
                "1002,94001,94001,CORTESIA,1,10,0,102,102,, ,1, ,1,,0,A0002,1410,121526,1"})
     End Sub
 

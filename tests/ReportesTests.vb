@@ -41,15 +41,16 @@ Public Class ReportesTests
     End Sub
 
     <Theory>
-    <InlineData(1, "900", "(0 | 20101 | REFRESCO | 1.00 | 20.00)")>
-    <InlineData(1, "555", Nothing)>
-    <InlineData(2, "900", Nothing)>
-    Public Sub Reporte04_CancelacionesPorTipoYGerente(ByVal intCanc As Integer, ByVal strGerente As String, ByVal strRenglon As String)
+    <InlineData(1, "900", "(0 | 20101 | REFRESCO | 1.00 | 20.00)", "FLAN")>
+    <InlineData(2, "900", "(0 | 30101 | FLAN | 1.00 | 40.00)", "REFRESCO")>
+    <InlineData(1, "555", "(aOrd | aPlu | aNol | aCan | aImp)", "REFRESCO")>
+    Public Sub Reporte04_CancelacionesOCorreccionesDelGerente(ByVal intCanc As Integer, ByVal strGerente As String, ByVal strRenglon As String, ByVal strAusente As String)
         mIntCanc = intCanc
         mStrGerenteNum = strGerente
         Dim strPdf As String = Reporte("04")
         Assert.Contains(If(intCanc = 1, "(Titulo: CANCELACIONES  )", "(Titulo: CORRECCIONES  )"), strPdf)
-        If strRenglon Is Nothing Then Assert.DoesNotContain("REFRESCO", strPdf) Else Assert.Contains(strRenglon, strPdf)
+        Assert.Contains(strRenglon, strPdf)
+        Assert.DoesNotContain(strAusente, strPdf)
     End Sub
 
     <Fact>
