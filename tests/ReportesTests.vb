@@ -134,12 +134,15 @@ Public Class ReportesTests
     End Sub
 
     <Fact>
-    Public Sub Impresion_SinPdf_ImprimeEnLaImpresoraDelPos()
+    Public Sub BotonExhibir_AlternaEntrePdfEImpresion()
         Dim frm As New frmVta_MenuPrincipal
         frm.nudOrd.Value = 1
         bollocal = True
         mExhImp = "0"
         mImpSvr = "CAJA1"
+        Pulsa(frm.btnExh)
+        Assert.Equal("ok", frm.GeneraReporte("03"))
+        Pulsa(frm.btnExh)
         Dim salida As New StringWriter
         Dim consola As TextWriter = Console.Out
         Console.SetOut(salida)

@@ -998,19 +998,19 @@ Public Class frmVta_MenuPrincipal
         Select Case bolBtnExh
             Case False
                 bolBtnExh = True
+                mExhImp = "1"
                 Try
                     btnExh.BackgroundImage = Image.FromFile(strRoj)
                     btnExh.ForeColor = Color.White
-                    mExhImp = "1"
                 Catch ex As Exception
                     btnExh.BackgroundImage = Nothing
                 End Try
             Case True
                 bolBtnExh = False
+                mExhImp = "0"
                 Try
                     btnExh.BackgroundImage = Image.FromFile(strBla)
                     btnExh.ForeColor = Color.Black
-                    mExhImp = "0"
                 Catch ex As Exception
                     btnExh.BackgroundImage = Nothing
                 End Try
