@@ -49,7 +49,8 @@ Public Module VarsSubsFuncs
         Next
 
         Dim dsGrupos As New DataSet
-        If File.Exists(Path.Combine(strDir, "Rep05.xml")) Then dsGrupos.ReadXml(Path.Combine(strDir, "Rep05.xml"))
+        Dim strGrupos As String = Path.Combine(strDir, "Rep05.xml")
+        If File.Exists(strGrupos) Then dsGrupos.ReadXml(strGrupos)
         dtPOSBFlashSales = TablaGrupo(dsGrupos, "Sales")
         dtPOSBFlashAdjustments = TablaGrupo(dsGrupos, "Adjustments")
         dtPOSBFlashReceipts = TablaGrupo(dsGrupos, "Receipts")
