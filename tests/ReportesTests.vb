@@ -15,7 +15,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub Reporte01_VentasPorCategoriaConSusTotales()
         Dim strPdf As String = Reporte("01")
-        Assert.Contains("Titulo: VENTAS" & vbLf, strPdf.Replace(") Tj T*", ""))
+        Assert.Contains("(Titulo: VENTAS)", strPdf)
         Assert.Contains("(1 | ALIMENTOS | 3.00 | 130.00 | 86.67)", strPdf)
         Assert.Contains("(2 | BEBIDAS | 1.00 | 20.00 | 13.33)", strPdf)
         Assert.Contains("(TotalAbierto: 50.00)", strPdf)
