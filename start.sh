@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
-# Starts RalteLor (default) or CnfVta as on a POS PC: a run folder holds ContosoDocs (CnfVta.dat,
-# contoso.txt) and pos (the sample POS data of stubs/pos, kept between runs); /c links to it so
-# that the programs' drive, Mid(CurDir, 1, 2), is "/c", and they start in /c/pos.
+# Starts RalteLor (default) or CnfVta as on a POS PC: the run folder /c, a real folder so that the
+# programs' drive, Mid(CurDir, 1, 2), is "/c", holds ContosoDocs (CnfVta.dat, contoso.txt) and pos
+# (the sample POS data of stubs/pos, kept between runs); they start in /c/pos.
 cd "$(dirname "$0")" || exit 1
 prog=${1:-RalteLor}
 case "$prog" in
@@ -11,12 +11,12 @@ case "$prog" in
 esac
 dotnet build "$proj" -nologo -v q || exit 1
 exe="$PWD/${proj%/*}/bin/Debug/net48/$prog.exe"
-run="${VENTASPOS_RUN:-/tmp/ventaspos}"
+run=/c
+[ -L "$run" ] && rm "$run"
 mkdir -p "$run/ContosoDocs" "$run/pos"
 cp -n 002_RalteLor/src/CnfVta.dat "$run/ContosoDocs/"
 touch "$run/ContosoDocs/contoso.txt"
 cp -n stubs/pos/* "$run/pos/"
-ln -sfn "$run" /c
 cd /c/pos || exit 1
 export MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi
