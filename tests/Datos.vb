@@ -25,7 +25,7 @@ Module Datos
         Tabla("OrderRecs" & strd, "RecPointerExt,RecPointer,LastTransPointer,Order,Folio10,Date,Time,Location,PrimaryServer,Cashier,Tendered,Charges:d,Tax:d,Change:d,Guests:i,St",
               {"A,0001,A0001,1001,F01,121526,1300,1,101,101,1,116,16,4,2,1",
                "A,0002,A0002,1002,F02,121526,1400,1,102,, ,0,0,0,1,1"})
-        Tabla("OrderTransactions" & strd, "Order,UPC,PLU,UPCDesc,Quantity:d,Amount:d,Tip:d,PrimaryServer,CurrentServer,VoidSvr,Void,St,NewDay,DisplayStatus,TenderCode,TaxCode,LastTransPointer,Time,Date,Location",
+        Tabla("OrderTransactions" & strd, Transacciones,
               {"1001,98001,98001,COMEDOR,1,0,0,101,101,, ,1, ,1,,0,A0001,1200,121526,1",
                "1001,7501,10101,TACOS,2,80,0,101,101,, ,1, ,1,,1,A0001,1210,121526,1",
                "1001,7502,20101,REFRESCO,1,20,0,101,101,, ,1, ,1,,1,A0001,1215,121526,1",
@@ -35,6 +35,18 @@ Module Datos
                "1002,7501,10101,TACOS,1,50,0,102,102,, ,1, ,1,,1,A0002,1405,121526,1",
                "1002,7503,30101,FLAN,1,40,0,102,102,900,V,1, , ,,1,A0002,1408,121526,1",
                "1002,94001,94001,CORTESIA,1,10,0,102,102,, ,1, ,1,,0,A0002,1410,121526,1"})
+    End Sub
+
+    Public Const Transacciones As String = "Order,UPC,PLU,UPCDesc,Quantity:d,Amount:d,Tip:d,PrimaryServer,CurrentServer,VoidSvr,Void,St,NewDay,DisplayStatus,TenderCode,TaxCode,LastTransPointer,Time,Date,Location"
+
+    ''' <summary>
+    ''' Adds a row to a table written by Tabla.
+    ''' </summary>
+    Public Sub Agrega(ByVal strNombre As String, ByVal strFila As String)
+        Dim ds As New DataSet
+        ds.ReadXml(strNombre & ".xml")
+        ds.Tables(0).Rows.Add(strFila.Split(","c))
+        ds.Tables(0).WriteXml(strNombre & ".xml", XmlWriteMode.WriteSchema)
     End Sub
 
     ''' <summary>

@@ -96,6 +96,30 @@ Public Class ReportesTests
         Assert.Contains("(0 | CORTESIAS | 94 | 1 | 10.00 | 0.00)", strPdf)
         Assert.Contains("(0 | EFECTIVO | 91101 | 1 | 120.00 | )", strPdf)
         Assert.Contains("(3 |     Total Cobrado |  |  | 130.00 | )", strPdf)
+        Assert.Equal(130D, decRep08RecepTotal)
+    End Sub
+
+    <Fact>
+    Public Sub Reporte09_DolaresSinTipoDeCambio_YLuegoUnDiaSinDolares()
+        GrabaGrupos(GruposDelDia)
+        Agrega("OrderTransactions1", "1001,91102,91102,DOLARES,1,40,0,101,101,, ,1, ,1,a,0,A0001,1300,121526,1")
+        Dim strPdf As String = Reporte("09")
+        Assert.Contains("| Tipo de Cambio |  |  | 0.00 | )", strPdf)
+        Assert.Contains("| Dolares Neto |  |  | 0.00 | )", strPdf)
+        Agrega("Plus", "91102,9,DOLARES,20")
+        Assert.Contains("| Dolares Neto |  |  | 2.00 | )", Reporte("09"))
+        EscribeDia()
+        strPdf = Reporte("09")
+        Assert.Contains("(1 |     Total Efectivo | 99999 |  | 120.00 | )", strPdf)
+        Assert.Contains("| Tipo de Cambio |  |  | 0.00 | )", strPdf)
+        Assert.Contains("| Dolares Neto |  |  | 0.00 | )", strPdf)
+    End Sub
+
+    <Fact>
+    Public Sub Reporte08_VentasSinLiquidar_NoDetienenElReporte()
+        GrabaGrupos(GruposDelDia)
+        Tabla("OrderTransactions1", Transacciones, {"1002,7501,10101,TACOS,1,50,0,102,102,, ,0, ,1,,1,A0002,1405,121526,1"})
+        Assert.Contains("(0 | ALIMENTOS | 1 | 1 | 50.00 | 0.00 | 0.00)", Reporte("08"))
     End Sub
 
     <Fact>
@@ -111,16 +135,42 @@ Public Class ReportesTests
     End Sub
 
     <Fact>
+    Public Sub Reporte10_PropinaDeSuCuenta_YVentasSinLiquidar()
+        GrabaGrupos(GruposDelDia)
+        Agrega("OrderTransactions1", "1001,96001,96001,PROPINA,1,10,10,101,101,, ,1, ,1,c,0,A0001,1300,121526,1")
+        Agrega("OrderTransactions1", "1003,7501,10101,TACOS,1,50,0,103,103,, ,0, ,1,,1,A0003,1500,121526,1")
+        mTar = "101"
+        mStrMeseroNum = mTar
+        Assert.Contains("(TotalPropTarj: 10.00)", Reporte("10"))
+        mTar = "103"
+        mStrMeseroNum = mTar
+        Assert.Contains("(0 | ALIMENTOS | 1 | 1 | 50.00 | 0.00 | 0.00)", Reporte("10"))
+    End Sub
+
+    <Fact>
     Public Sub Reporte11_UpcsDelMeseroEnElOrdenElegido()
         Dim frm As New frmVta_MenuPrincipal
         frm.cmbSku.SelectedIndex = 2
         mTar = "101"
         mStrMeseroNum = mTar
+        Agrega("OrderTransactions1", "1001,0000,40101,CAFE,1,15,0,101,101,, ,1, ,1,,1,A0001,1216,121526,1")
         Dim strPdf As String = Reporte("11", frm)
         Assert.Contains("(0 | 7501 | TACOS | 2.00 | 40.00 | 1)", strPdf)
         Assert.Contains("(1 | 7502 | REFRESCO | 2.00 | 20.00 | 1)", strPdf)
         Assert.Contains("(2 | 91101 | EFECTIVO | 1.00 | 116.00 | 0)", strPdf)
+        Assert.Contains("(3 | 0000 | CAFE | 1.00 | 15.00 | 1)", strPdf)
         Assert.DoesNotContain("LLEVAR", strPdf)
+    End Sub
+
+    <Fact>
+    Public Sub Reporte12_AbiertoYIvaDelCajero()
+        mStrCajeroNum = "101"
+        CalculaReporte12("1")
+        Assert.Equal(58D, decRep12TotAbierto)
+        Assert.Equal(16D, decRep12TotIva)
+        mStrCajeroNum = "102"
+        CalculaReporte12("1")
+        Assert.Equal(0D, decRep12TotIva)
     End Sub
 
     <Fact>
@@ -153,6 +203,16 @@ Public Class ReportesTests
         End Try
         Assert.StartsWith("Impresora: CAJA1" & Environment.NewLine & "cyrCortYdesc.rpt", salida.ToString)
         Assert.Contains("0 | 1002 | 94001 | CORTESIA | 10.00 | 102 | 1410", salida.ToString)
+    End Sub
+
+    <Fact>
+    Public Sub Exportar_SinPoderBorrarElPdfAnterior_AvisaElError()
+        Directory.CreateDirectory("C:\ContosoDocs\Reps\Pos\Rep03.pdf")
+        Dim frm As New frmVta_MenuPrincipal
+        frm.nudOrd.Value = 1
+        bollocal = True
+        mExhImp = "1"
+        Assert.Single(CierraMensajes(Sub() Assert.Equal("no", frm.GeneraReporte("03"))))
     End Sub
 
     <Fact>

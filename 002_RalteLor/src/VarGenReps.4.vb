@@ -150,6 +150,8 @@ Partial Module VarGenReps
             '---- Total del Iva ----
             cto = dtOrderRecs.Compute("Sum(Tax)", "St = '1'")
             If IsDBNull(cto) Then decIva = 0 Else decIva = cto
+            cto = dtOrderRecs.Compute("Sum(Tax)", "St = '0'")
+            If IsDBNull(cto) Then decIvaAnt = 0 Else decIvaAnt = cto
             '---- Total de Clientes ----
             cto = dtOrderRecs.Compute("Sum(Guests)", "St = '1'")
             If IsDBNull(cto) Then intClientes = 0 Else intClientes = cto
@@ -301,7 +303,7 @@ tag3:
                 End If
                 ' aPor is this group's current amount as a percentage of current sales. For
                 ' example, 300 out of 1200 gives 25.
-                If strImporte(i) = 0 Then
+                If strImporte(i) = 0 Or decSalesTotal = 0 Then
                     drwRep05Sales("aPor") = 0
                 Else
                     drwRep05Sales("aPor") = (strImporte(i) / decSalesTotal) * 100
@@ -329,7 +331,7 @@ tag3:
             Else
                 drwRep05Sales("aImpAnt") = strAnterior(20)
             End If
-            If strImporte(20) = 0 Then
+            If strImporte(20) = 0 Or decSalesTotal = 0 Then
                 drwRep05Sales("aPor") = 0
             Else
                 drwRep05Sales("aPor") = (strImporte(20) / decSalesTotal) * 100

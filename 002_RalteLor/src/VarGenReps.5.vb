@@ -16,8 +16,11 @@ Partial Module VarGenReps
         Dim intRen As Integer = 0
 
         ' These are module-level totals, reset on every call so a second run does not add onto the
-        ' first. decMN, decDllsMN, decTipoCambio and decDolares are not reset here; they are only
-        ' assigned in the receipts loop.
+        ' first or show its cash and dollar figures.
+        decMN = 0
+        decDllsMN = 0
+        decTipoCambio = 0
+        decDolares = 0
         decSalesTotal = 0
         decSalesQuanTotal = 0
         decIva = 0
@@ -473,14 +476,15 @@ Partial Module VarGenReps
                         ElseIf drNew.Item("aPlus") = "91102" Then
                             mTipoCambio = mTipoCambio
                             ' The exchange rate comes from column 3 of this PLU's idxPlus entry.
-                            ' Dollars are amount divided by rate, e.g. 1800 / 18 = 100.
+                            ' Dollars are amount divided by rate, e.g. 1800 / 18 = 100; with no
+                            ' rate they are 0.
                             If idxPlus.TryGetValue(drNew.Item("aPlus"), rwPlu) Then
                                 decTipoCambio = rwPlu(3)
                             Else
                                 decTipoCambio = 0
                             End If
                             drNew.Item("aImp") = decImporte
-                            decDolares = decImporte / decTipoCambio
+                            If decTipoCambio <> 0 Then decDolares = decImporte / decTipoCambio
                             decDllsMN = decImporte
                             decTot = decTot + decImporte
                         Else
@@ -580,9 +584,9 @@ Partial Module VarGenReps
                     dtRep08Recep = dRenglones.CopyToDataTable
                 End If
 
-                ' This sum runs over every remaining row, including the 99999, "Total Cobrado",
-                ' "IVA+Prop" and "Venta Total" rows, not over tenders alone.
-                oTotV = dtRep08Recep.Compute("Sum(aImp)", Nothing)
+                ' The sum runs over the tender rows and "Otros", not over the 99999, "Total
+                ' Cobrado", "IVA+Prop" and "Venta Total" rows.
+                oTotV = dtRep08Recep.Compute("Sum(aImp)", "aPlus <> '99999' OR aDes = 'Otros'")
                 If IsDBNull(oTotV) Then
                     decRecepTotal = 0
                 Else

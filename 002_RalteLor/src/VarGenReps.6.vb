@@ -139,7 +139,7 @@ Partial Module VarGenReps
                 decTotalCambio = CDec(obj)
             End If
 
-            obj = dtOrderTransactions.Compute("Sum(Tip)", "(Void <> 'V' AND St = '1' AND PrimaryServer <> '" & mStrMeseroNum & "' AND CurrentServer = '" & mStrMeseroNum & "') ")
+            obj = dtOrderTransactions.Compute("Sum(Tip)", "(Void <> 'V' AND St = '1' AND CurrentServer = '" & mStrMeseroNum & "') ")
             If IsDBNull(obj) Then
                 decPropTarj = 0
             Else
@@ -405,7 +405,7 @@ filledRecAnt:
                 Else
                     dr("aImpAnt") = arrayImportesPlusAnt(dc)
                 End If
-                If arrayImportesPlus(dc) = 0 Then
+                If arrayImportesPlus(dc) = 0 Or decSalesTotal = 0 Then
                     dr("aPor") = 0
                 Else
                     dr("aPor") = (arrayImportesPlus(dc) / decSalesTotal) * 100
@@ -432,7 +432,7 @@ filledRecAnt:
             Else
                 dr("aImpAnt") = arrayImportesPlusAnt(20)
             End If
-            If arrayImportesPlus(20) = 0 Then
+            If arrayImportesPlus(20) = 0 Or decSalesTotal = 0 Then
                 dr("aPor") = 0
             Else
                 dr("aPor") = (arrayImportesPlus(20) / decSalesTotal) * 100

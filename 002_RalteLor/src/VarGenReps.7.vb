@@ -20,6 +20,7 @@ Partial Module VarGenReps
 
                 ' Without the SKUdb DSN under the current user, the product database is not used.
                 If Not regkeyx Is Nothing Then
+                    regkeyx.Close()
                     Dim strConnectionx As String
                     strConnectionx = "dsn=SKUdb;uid=<user>;pwd=<password>;"
                     Dim quercSKU As String = "SELECT [SKU_INDEX],CONVERT(VARCHAR(MAX),SKU_Record,2),[ID_INDEX] FROM dbo.SKU2 Where SKU_INDEX like '12%'"
@@ -92,7 +93,7 @@ Partial Module VarGenReps
             Group dtRows By UPC = DirectCast(dtRows(1), String) Into grpDesc = Group
             Select UPC, upcQuantity = grpDesc.Sum(Function(dtRows) DirectCast(dtRows(4), Decimal)),
                    upcSum = grpDesc.Sum(Function(dtRows) DirectCast(dtRows(5), Decimal)),
-                   upcDesc = grpDesc.First(Function(dtRows) DirectCast(dtRows(1), String))
+                   upcDesc = grpDesc.First()
 
             For Each Items In top10
 

@@ -54,6 +54,7 @@ Partial Module VarGenReps
             decRep12TotCobrado = Nothing
             decRep12TotAbierto = Nothing
             decRep12TotAbiertoIva = Nothing
+            decRep12TotIva = Nothing
 
             decRep12Tot91 = Nothing : decRep12Tot92 = Nothing : decRep12Tot93 = Nothing : decRep12Tot94 = Nothing
             decRep12Tot95 = Nothing : decRep12Tot96 = Nothing : decRep12Tot97 = Nothing : decRep12Tot98 = Nothing : decRep12Tot99 = Nothing
@@ -76,7 +77,7 @@ Partial Module VarGenReps
             decRep12VtaTotal = Nothing
 
             ' decCambio and decRep12TotIva are only set inside this block. With no paid accounts,
-            ' decCambio stays 0 and decRep12TotIva keeps its prior value.
+            ' both stay 0.
             If odt.Rows.Count > 0 Then
 
                 For Each obj In odt.Rows
@@ -296,10 +297,7 @@ Partial Module VarGenReps
             'RESUMEN TOTAL DE IMPORTES NO COBRADOS
             '
             strFilter = "Tendered = ' ' and LastTransPointer <> ''"
-            ' When odt is empty, odr keeps the empty result from the first Select.
-            If odt.Rows.Count > 0 Then
-                odr = odt.Select(strFilter)
-            End If
+            odr = dtOrderRecs.Select(strFilter)
 
 
 

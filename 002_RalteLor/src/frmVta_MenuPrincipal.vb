@@ -186,8 +186,8 @@ Public Class frmVta_MenuPrincipal
         bolBtnExp = False
         ' 0 means print, which matches the preview button starting off.
         mExhImp = 0
-        If Not Directory.Exists(Mid(CurDir, 1, 2) & "\ContosoDocs\Reps\Pos") Then
-            Directory.CreateDirectory(Mid(CurDir, 1, 2) & "\ContosoDocs\Reps\Pos")
+        If Not Directory.Exists(strPathReps) Then
+            Directory.CreateDirectory(strPathReps)
         End If
 
         If strRepEsp = "1" Then
@@ -747,7 +747,7 @@ Public Class frmVta_MenuPrincipal
             End Select
 
             ' Every report receives these parameters. Any exception in this block lands in the
-            ' outer Catch, so nothing is printed or exported.
+            ' outer Catch, which shows its message, so nothing is printed or exported.
             crReportDocument.SetParameterValue("NombreEmpresa", mNombreEmpresa)
             crReportDocument.SetParameterValue("Titulo", strTit)
             crReportDocument.SetParameterValue("Tarjeta", "9999 VENTAS")
@@ -762,8 +762,8 @@ Public Class frmVta_MenuPrincipal
             End Try
 
             ' File.Delete does nothing when the file is absent. If the file is locked, for
-            ' instance open in a viewer, the delete throws and the outer Catch ends the run with
-            ' nothing printed or exported.
+            ' instance open in a viewer, the delete throws and the outer Catch shows the error and
+            ' ends the run with nothing printed or exported.
             File.Delete(stRepName)
 
             ' mExhImp "1" comes from the preview toggle. The PDF is opened with the program the
@@ -780,7 +780,9 @@ Public Class frmVta_MenuPrincipal
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
+        crReportDocument.Dispose()
 
     End Sub
 
@@ -966,6 +968,7 @@ Public Class frmVta_MenuPrincipal
             End If
 
             Try
+                btn(intI).BackgroundImage?.Dispose()
                 btn(intI).BackgroundImage = Image.FromFile(strCol)
             Catch ex As Exception
                 btn(intI).BackgroundImage = Nothing
