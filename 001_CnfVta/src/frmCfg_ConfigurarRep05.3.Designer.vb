@@ -1,4 +1,0 @@
-Partial Class frmCfg_ConfigurarRep05
-    Inherits System.Windows.Forms.Form
-
-End Class
