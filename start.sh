@@ -5,8 +5,8 @@
 cd "$(dirname "$0")" || exit 1
 prog=${1:-RalteLor}
 case "$prog" in
-  RalteLor) proj=002_RalteLor/src/RalteLor.vbproj ;;
-  CnfVta) proj=001_CnfVta/src/CnfVta.vbproj ;;
+  RalteLor) proj=RalteLor/RalteLor.vbproj ;;
+  CnfVta) proj=CnfVta/CnfVta.vbproj ;;
   *) echo "usage: $0 [RalteLor|CnfVta]" >&2; exit 2 ;;
 esac
 dotnet build "$proj" -nologo -v q || exit 1
@@ -14,7 +14,7 @@ exe="$PWD/${proj%/*}/bin/Debug/net48/$prog.exe"
 run=/c
 [ -L "$run" ] && rm "$run"
 mkdir -p "$run/ContosoDocs" "$run/pos"
-cp -n 002_RalteLor/src/CnfVta.dat "$run/ContosoDocs/"
+cp -n RalteLor/CnfVta.dat "$run/ContosoDocs/"
 touch "$run/ContosoDocs/contoso.txt"
 cp -n stubs/pos/* "$run/pos/"
 cd /c/pos || exit 1
