@@ -134,8 +134,6 @@ Partial Module VarGenReps
         Catch ex As Exception
             mStrRepMsg = ex.Message
         End Try
-        decRep07TotAbierto = decRep07TotAbierto
-        decRep07TotCobrado = decRep07TotCobrado
         Return dtOrds
     End Function
 

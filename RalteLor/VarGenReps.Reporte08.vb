@@ -447,10 +447,6 @@ tag3:
             cto = dtRep08Recep.Compute("Sum(aImpAnt)", Nothing)
             If IsDBNull(cto) Then decRecepTotalAnt = 0 Else decRecepTotalAnt = cto
 
-            dtRep08Sales = dtRep08Sales
-            dtRep08Adjs = dtRep08Adjs
-            dtRep08Recep = dtRep08Recep
-
             ' The printing code reads these Rep08 fields. They are written only after every
             ' earlier step succeeds, so after an exception they still hold the previous run's
             ' values.

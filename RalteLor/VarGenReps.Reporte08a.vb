@@ -154,8 +154,6 @@ Partial Module VarGenReps
                 Next
             End If
 
-            dtOrderTransactions = dtOrderTransactions
-
             'VENTAS
             oTotV = dtOrderTransactions.Compute("Sum(Amount)", "(PLU NOT LIKE '9%' AND Void <> 'V' AND St = '1')")
             If IsDBNull(oTotV) Then
@@ -279,7 +277,6 @@ Partial Module VarGenReps
             End If
 
             'AJUSTES
-            dtRep08Adjs = dtRep08Adjs
 
             intRen = 0
             For Each dRow In dtPOSBFlashAdjustments.Rows
@@ -426,7 +423,6 @@ Partial Module VarGenReps
             Next
 
             strNMCR = String.Empty
-            dtRep08Recep = dtRep08Recep
             For Each drNew In dtRep08Recep.Rows
                 ' 00000 rows get no amount but survive the later filter.
                 If drNew.Item("aPlus") = "00000" Then
@@ -474,7 +470,6 @@ Partial Module VarGenReps
                             decMN = decImporte + decTotalCambio
                             decTot = decTot + (decImporte + decTotalCambio)
                         ElseIf drNew.Item("aPlus") = "91102" Then
-                            mTipoCambio = mTipoCambio
                             ' The exchange rate comes from column 3 of this PLU's idxPlus entry.
                             ' Dollars are amount divided by rate, e.g. 1800 / 18 = 100; with no
                             ' rate they are 0.
@@ -670,10 +665,6 @@ Partial Module VarGenReps
             For intRenD As Integer = 0 To dtRep08Recep.Rows.Count - 1
                 dtRep08Recep.Rows(intRenD).Item("aOrd") = intRenD
             Next
-
-            dtRep08Sales = dtRep08Sales
-            dtRep08Adjs = dtRep08Adjs
-            dtRep08Recep = dtRep08Recep
 
             ' These fields are published only if every step succeeded. After an exception they
             ' keep their previous values.

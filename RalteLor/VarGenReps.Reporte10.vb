@@ -668,9 +668,6 @@ filledRecAnt:
 
             ' The decRep10 values are read when the report is printed, so they must be set after
             ' every total above is final.
-            dtRep10Sales = dtRep10Sales
-            dtRep10Adjs = dtRep10Adjs
-            dtRep10Recep = dtRep10Recep
             decRep10SalesTotal = decSalesTotal
             decRep10SalesQuanTotal = decSalesQuanTotal
             decRep10TotalIva = decIva

@@ -408,33 +408,6 @@ Partial Module VarGenReps
             mStrRepMsg = exc.Message
         End Try
 
-        decRep12TotAbierto = decRep12TotAbierto
-        decRep12TotCobrado = decRep12TotCobrado
-        decRep12Pesos = decRep12Pesos
-        decRep12Dolares = decRep12Dolares
-        decRep12EfecNet = decRep12EfecNet
-        decRep12TC = decRep12TC
-        decRep12TotIva = decRep12TotIva
-        decRep12Tot91 = decRep12Tot91
-        decRep12Tot92 = decRep12Tot92
-        decRep12Tot93 = decRep12Tot93
-        decRep12Tot94 = decRep12Tot94
-        decRep12Tot95 = decRep12Tot95
-        decRep12Tot96 = decRep12Tot96
-        decRep12Tot97 = decRep12Tot97
-        decRep12Tot98 = decRep12Tot98
-        decRep12Tot99 = decRep12Tot99
-        decRep12EntEfec = decRep12EntEfec
-        decRep12SalEfec = decRep12SalEfec
-        decRep12Propinas = decRep12Propinas
-        intRep12EntEfecCount = intRep12EntEfecCount
-        intRep12SalEfecCount = intRep12SalEfecCount
-        mStrCajeroNol = mStrCajeroNol
-        mStrCajeroNum = mStrCajeroNum
-        intRep12Cuentas = intRep12Cuentas
-        decRep12VtaTotal = decRep12VtaTotal
-
-
         Return dt12
 
     End Function

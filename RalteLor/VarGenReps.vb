@@ -369,20 +369,6 @@ Partial Module VarGenReps
                 intRep01NumCancel = CInt(res)
             End If
 
-            intRep01NumCtas = intRep01NumCtas
-            intRep01NumAbiertas = intRep01NumAbiertas
-
-            decRep01TotAbierto = decRep01TotAbierto
-            decRep01TotAbiertoIva = decRep01TotAbiertoIva
-
-            decRep01TotCerrado = decRep01TotCerrado
-            decRep01TotCerradoIva = decRep01TotCerradoIva
-
-            decRep01TotalCortDesc = decRep01TotalCortDesc
-            decRep01TotCancelaciones = decRep01TotCancelaciones
-            intRep01NumCortDes = intRep01NumCortDes
-            intRep01NumCancel = intRep01NumCancel
-
         Catch ex As Exception
             ' Errors are not rethrown. The message is kept in mStrRepMsg, and the rows and totals
             ' reached so far are returned.
