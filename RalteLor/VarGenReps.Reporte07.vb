@@ -4,7 +4,6 @@ Partial Module VarGenReps
     ''' totals are reset only after a successful load.
     ''' </summary>
     Public Function CalculaReporte07(Optional ByVal strd As String = "0", Optional ByVal strServerName As String = "localhost", Optional ByVal bolLocal As Boolean = True, Optional ByVal bolBK As Boolean = False, Optional ByVal strBKDate As String = "01012001") As DataTable
-        Dim decVentaTotal As Decimal
         Dim dtOrds As New DataTable
         With dtOrds
             .Columns.Add("aOrd", GetType(Integer))
@@ -42,7 +41,7 @@ Partial Module VarGenReps
             If IsDBNull(objResult) Then
                 decRep07TotCobrado = 0
             Else
-                decRep07TotCobrado = objResult + decVentaTotal
+                decRep07TotCobrado = objResult
             End If
 
             'Recorre ordenes cerradas para incluirlas

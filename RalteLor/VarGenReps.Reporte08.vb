@@ -196,7 +196,7 @@ Partial Module VarGenReps
                         ' Prefixes are recorded only for rows scanned up to a match. Rows not yet
                         ' reached by any transaction print as 0 in aPlus.
                         strAdjPlus(intPlu) = drwOPS.Item("Plus")
-                        If strTemp.ToString.StartsWith(drwOPS.Item("Plus")) Then
+                        If strTemp.StartsWith(drwOPS.Item("Plus")) Then
                             If drwOP.Item("NewDay") = "f" Then
                                 strAdjAnt(intPlu) += drwOP.Item("Amount")
                             Else
@@ -217,7 +217,7 @@ tag1:
                     intPlu = 0
                     For Each drwOPS As DataRow In dtPOSBFlashReceipts.Rows
                         strRecPlus(intPlu) = drwOPS.Item("Plus")
-                        If strTemp.ToString.StartsWith(drwOPS.Item("Plus")) Then
+                        If strTemp.StartsWith(drwOPS.Item("Plus")) Then
                             If drwOP.Item("NewDay") = "f" Then
                                 strRecAnt(intPlu) += drwOP.Item("Amount")
                             Else
@@ -244,7 +244,7 @@ tag2:
                     ' sales prefixes.
                     For Each drwOPS As DataRow In dtPOSBFlashSales.Rows
                         strSales(intPlu) = drwOPS.Item("Plus")
-                        If strTemp.ToString.StartsWith(drwOPS.Item("Plus")) Then
+                        If strTemp.StartsWith(drwOPS.Item("Plus")) Then
                             If drwOP.Item("NewDay") = "f" Then
                                 strAnterior(intPlu) += drwOP.Item("Amount")
                             Else

@@ -138,7 +138,6 @@ Partial Module VarGenReps
             dRenglones = dtOrderTransactions.Select(strSelect)
 
             If dRenglones.Length > 0 Then
-                dtTmpCancels = New DataTable
                 dtTmpCancels = dRenglones.CopyToDataTable
                 For Each dRenglon In dtTmpCancels.Rows
                     ' Tender 'b' rows are split by sign. Negative amounts count as cash in and
@@ -209,8 +208,6 @@ Partial Module VarGenReps
             Else
                 decPromVtaCli = 0
             End If
-
-            drNew = dtPOSBFlashSales.NewRow
 
             For Each drTmp In dtPOSBFlashSales.Rows
                 drNew = dtRep08Sales.NewRow

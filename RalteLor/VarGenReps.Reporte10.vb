@@ -264,7 +264,7 @@ Partial Module VarGenReps
                 intArrayPos = 0
 
                 Dim strPlu As String = drO("PLU")
-                If strPlu.ToString.StartsWith("9") Then
+                If strPlu.StartsWith("9") Then
                     '-------------------------------------------------------------
                     'TRATANDOSE DE UN AJUSTE DE PRODUCTOS
                     '-------------------------------------------------------------
@@ -273,7 +273,7 @@ Partial Module VarGenReps
                         For Each drPB As DataRow In dtPOSBFlashAdjustments.Rows
                             arrayDescsMin(intArrayPos) = drPB("Plus")
 
-                            If strPlu.ToString.StartsWith(drPB("Plus")) Then
+                            If strPlu.StartsWith(drPB("Plus")) Then
                                 arrayImportesAjsMin(intArrayPos) += drO("Amount")
                                 arrayCantidadesAjsMin(intArrayPos) += drO("Quantity")
                                 bolPluFound = True
@@ -293,7 +293,7 @@ filled:
                         For Each drPB As DataRow In dtPOSBFlashReceipts.Rows
                             arrayDescsMinRec(intArrayPos) = drPB("Plus")
 
-                            If strPlu.ToString.StartsWith(drPB("Plus")) Then
+                            If strPlu.StartsWith(drPB("Plus")) Then
                                 arrayImportesRecMin(intArrayPos) += drO("Amount")
                                 arrayCantidadesRecMin(intArrayPos) += drO("Quantity")
                                 bolPluFound = True
@@ -310,7 +310,7 @@ filledAj:
                         For Each drPB As DataRow In dtPOSBFlashAdjustments.Rows
                             arrayDescsMin(intArrayPos) = drPB("Plus")
 
-                            If strPlu.ToString.StartsWith(drPB("Plus")) Then
+                            If strPlu.StartsWith(drPB("Plus")) Then
                                 arrayImportesAjsMinAnt(intArrayPos) += drO("Amount")
                                 ' Quantities from both branches go into arrayCantidadesAjsMin, so
                                 ' aCan is not split by day the way aImp and aImpAnt are.
@@ -328,7 +328,7 @@ filledAjAnt:
                         For Each drPB As DataRow In dtPOSBFlashReceipts.Rows
                             arrayDescsMinRec(intArrayPos) = drPB("Plus")
 
-                            If strPlu.ToString.StartsWith(drPB("Plus")) Then
+                            If strPlu.StartsWith(drPB("Plus")) Then
                                 arrayImportesRecMinAnt(intArrayPos) += drO("Amount")
                                 arrayCantidadesRecMin(intArrayPos) += drO("Quantity")
                                 bolPluFound = True
@@ -345,7 +345,7 @@ filledRecAnt:
                         ' Matching is by prefix and the first match wins, so a shorter Plus listed
                         ' earlier shadows longer ones after it. NewDay 'f' marks the carried-over
                         ' previous day.
-                        If strPlu.ToString.StartsWith(drPB("Plus")) Then
+                        If strPlu.StartsWith(drPB("Plus")) Then
                             If drO("NewDay") = "f" Then
                                 arrayImportesPlusAnt(intArrayPos) += drO("Amount")
                                 arrayCantidadesCan(intArrayPos) += drO("Quantity")

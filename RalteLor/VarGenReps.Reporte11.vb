@@ -24,7 +24,6 @@ Partial Module VarGenReps
                     Dim strConnectionx As String
                     strConnectionx = "dsn=SKUdb;uid=<user>;pwd=<password>;"
                     Dim quercSKU As String = "SELECT [SKU_INDEX],CONVERT(VARCHAR(MAX),SKU_Record,2),[ID_INDEX] FROM dbo.SKU2 Where SKU_INDEX like '12%'"
-                    Dim cmdx = New OdbcCommand(quercSKU)
                     Dim adapterx As OdbcDataAdapter
                     Dim connxx As New OdbcConnection(strConnectionx)
                     Try
@@ -88,7 +87,7 @@ Partial Module VarGenReps
             ' Rows with zero quantity are dropped. The rest are grouped by UPC, with quantity and
             ' amount summed; one row of each group supplies the description and tax code.
             Dim top10 = From dtRows In dtOrderTransactions.AsEnumerable
-            Where DoComPare((DirectCast(dtRows(4), Decimal)), 0) <> 0 And
+            Where DoComPare(DirectCast(dtRows(4), Decimal), 0) <> 0 And
             DirectCast(dtRows(8), String) Like mStrMeseroNum
             Group dtRows By UPC = DirectCast(dtRows(1), String) Into grpDesc = Group
             Select UPC, upcQuantity = grpDesc.Sum(Function(dtRows) DirectCast(dtRows(4), Decimal)),

@@ -301,7 +301,6 @@ Partial Module VarGenReps
 
 
 
-            odt = New DataTable
             ' Clone keeps the schema. ImportRow, unlike CopyToDataTable, needs no guard for an
             ' empty odr.
             odt = dtOrderRecs.Clone

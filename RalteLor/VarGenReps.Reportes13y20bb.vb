@@ -136,7 +136,6 @@ Partial Module VarGenReps
                 tbMovPagosCap = tbMovPagosCap.DefaultView.ToTable
             End If
 
-            Dim PLUsGroups = From row1 In tbMovPagosCap.AsEnumerable() Group row1 By VtaxPLUS = row1.Field(Of String)("aFol") Into PLUgrp = Group Select PLU = VtaxPLUS, pluQuantity = PLUgrp.Sum(Function(row) row.Field(Of Decimal)("aCar"))
         Catch ex As Exception
             ' Rows added before the error are still returned, and the message is left for the
             ' caller.

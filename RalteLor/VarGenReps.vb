@@ -223,13 +223,13 @@ Partial Module VarGenReps
             ' Categories are the first digit of the PLU, 1 to 8. Index 0 of the arrays is never
             ' used.
             For i = 1 To 8
-                res = dtOrderTransactions.Compute("Sum(Amount)", "(PLU LIKE '" & CStr(i) & "%' AND Void <> 'V' AND St = '1')")
+                res = dtOrderTransactions.Compute("Sum(Amount)", "(PLU LIKE '" & i & "%' AND Void <> 'V' AND St = '1')")
                 If IsDBNull(res) Then
                     dblPlusSum(i) = 0
                 Else
                     dblPlusSum(i) = CDec(res)
                 End If
-                res = dtOrderTransactions.Compute("Sum(Quantity)", "(PLU LIKE '" & CStr(i) & "%' AND Void <> 'V' AND St = '1')")
+                res = dtOrderTransactions.Compute("Sum(Quantity)", "(PLU LIKE '" & i & "%' AND Void <> 'V' AND St = '1')")
                 If IsDBNull(res) Then
                     dblPlusQty(i) = 0
                 Else

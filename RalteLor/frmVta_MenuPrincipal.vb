@@ -739,7 +739,7 @@ Public Class frmVta_MenuPrincipal
                     ' computed but only displayed when strPropMro is "1".
                     decCorte = decPorProp / 100 * (mdecRecepTotalAnt - mdecPropTarjAnt)
                     If strPropMro = "1" Then
-                        crReportDocument.SetParameterValue("Corte", strTitPro & "  " & Format(decPorProp, "##0.00").ToString & "%      " & Format(decCorte, "##0.00").ToString)
+                        crReportDocument.SetParameterValue("Corte", strTitPro & "  " & Format(decPorProp, "##0.00") & "%      " & Format(decCorte, "##0.00"))
                     Else
                         crReportDocument.SetParameterValue("Corte", "")
                     End If
@@ -796,10 +796,9 @@ Public Class frmVta_MenuPrincipal
         ' report stays hidden.
         If Not File.Exists(strArch) Then
         Else
-            Dim strArchivo As String = strArch
             Dim strLineas() As String
             Try
-                strLineas = File.ReadAllLines(strArchivo)
+                strLineas = File.ReadAllLines(strArch)
 
                 Try
                     mImpSvr = strLineas(0).Trim
