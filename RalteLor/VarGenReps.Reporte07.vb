@@ -26,7 +26,7 @@ Partial Module VarGenReps
         Dim objResult As Object
         Dim strSql As String
         Dim objItem As Object
-        Dim dromasInfo As DataRow
+        Dim drCobrada As DataRow
         Dim drAbierta As DataRow
         Dim drCuenta As DataRow
         Dim dtrLast As DataRow
@@ -52,29 +52,29 @@ Partial Module VarGenReps
             ' nothing matches.
             If adrw.Length > 0 Then dtView = adrw.CopyToDataTable
             For Each objItem In dtView.Rows
-                dromasInfo = dtOrds.NewRow
-                dromasInfo("aFol") = objItem("Folio10")
-                dromasInfo("aCta") = objItem("Order")
-                dromasInfo("aHor") = objItem("Time")
+                drCobrada = dtOrds.NewRow
+                drCobrada("aFol") = objItem("Folio10")
+                drCobrada("aCta") = objItem("Order")
+                drCobrada("aHor") = objItem("Time")
                 ' The day is the two characters at zero-based position 2; a Date shorter than four
                 ' characters throws, and the catch ends the report.
-                dromasInfo("aDia") = CInt(objItem("Date").ToString.Substring(2, 2))
-                dromasInfo("aLoc") = objItem("Location")
+                drCobrada("aDia") = CInt(objItem("Date").ToString.Substring(2, 2))
+                drCobrada("aLoc") = objItem("Location")
 
                 If (idxEmp.TryGetValue(objItem("PrimaryServer"), rwPlu)) Then
-                    dromasInfo("aNma") = rwPlu(1).ToString.Trim
+                    drCobrada("aNma") = rwPlu(1).ToString.Trim
                 End If
 
-                dromasInfo("aCar") = objItem("Charges")
-                dromasInfo("aCaj") = objItem("Cashier")
+                drCobrada("aCar") = objItem("Charges")
+                drCobrada("aCaj") = objItem("Cashier")
 
                 If (idxEmp.TryGetValue(objItem("Cashier"), rwPlu)) Then
-                    dromasInfo("aNol") = rwPlu(1).ToString.Trim
+                    drCobrada("aNol") = rwPlu(1).ToString.Trim
                 End If
 
-                dromasInfo("aTnd") = objItem("Tendered")
-                dromasInfo("aPer") = objItem("Guests")
-                dtOrds.Rows.Add(dromasInfo)
+                drCobrada("aTnd") = objItem("Tendered")
+                drCobrada("aPer") = objItem("Guests")
+                dtOrds.Rows.Add(drCobrada)
             Next
 
             'Recorre ordenes abiertas para calcular totales y crear rows

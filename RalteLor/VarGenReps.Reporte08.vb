@@ -203,14 +203,14 @@ Partial Module VarGenReps
                                 strAdjImp(intPlu) += drwOP.Item("Amount")
                                 strAdjQ(intPlu) += CInt(drwOP.Item("Quantity"))
                             End If
-                            GoTo tag1
+                            GoTo finAjustes
                         End If
 
                         ' intPlu tracks the configuration row index so that slot i is printed with
                         ' row i.
                         intPlu += 1
                     Next
-tag1:
+finAjustes:
                     ' Adjustments have no catch-all slot, so a "9" PLU with no adjustment prefix
                     ' adds nothing there.
                     blExist = False
@@ -225,11 +225,11 @@ tag1:
                                 strRecQ(intPlu) += CInt(drwOP.Item("Quantity"))
                             End If
                             blExist = True
-                            GoTo tag2
+                            GoTo finRecibos
                         End If
                         intPlu += 1
                     Next
-tag2:
+finRecibos:
                     ' A "9" PLU with no receipt prefix goes into receipt slot 20.
                     If blExist = False Then
                         If drwOP.Item("NewDay") = "f" Then
@@ -252,11 +252,11 @@ tag2:
                                 strQuantity(intPlu) += CInt(drwOP.Item("Quantity"))
                             End If
                             blExist = True
-                            GoTo tag3
+                            GoTo finVentas
                         End If
                         intPlu += 1
                     Next
-tag3:
+finVentas:
                     'If PLU no esta en la lista, se adiciona en PLU Otros
                     If blExist = False Then
                         If drwOP.Item("NewDay") = "f" Then

@@ -39,12 +39,12 @@ Partial Module VarGenReps
 
         Dim oTotV As Object
         Dim strSelect As String
-        Dim decCtaPorCobrar As Decimal
-        Dim decDllsCtaPorCobrar As Decimal
+        Dim decOtros As Decimal
+        Dim decCanOtros As Decimal
         Dim decImporte, decCantidad As Decimal
-        Dim dtTmpCancels As DataTable
+        Dim dtTmp As DataTable
         Dim drNew As DataRow
-        Dim strNMCR As String
+        Dim strFiltroOtros As String
         Dim drTmp As DataRow
         Dim dRow, dRenglon As DataRow
         Dim decIvaTmp As Decimal
@@ -90,13 +90,13 @@ Partial Module VarGenReps
             dRenglones = dtOrderRecs.Select(strSelect)
             intNumCtasAbiertas = dRenglones.Length
 
-            dtTmpCancels = dtOrderRecs.Clone
+            dtTmp = dtOrderRecs.Clone
 
             For Each drTmp In dRenglones
-                dtTmpCancels.ImportRow(drTmp)
+                dtTmp.ImportRow(drTmp)
             Next
 
-            For Each dRow In dtTmpCancels.Rows
+            For Each dRow In dtTmp.Rows
 
                 ' Transactions are linked to an account by RecPointerExt followed directly by
                 ' RecPointer.
@@ -138,8 +138,8 @@ Partial Module VarGenReps
             dRenglones = dtOrderTransactions.Select(strSelect)
 
             If dRenglones.Length > 0 Then
-                dtTmpCancels = dRenglones.CopyToDataTable
-                For Each dRenglon In dtTmpCancels.Rows
+                dtTmp = dRenglones.CopyToDataTable
+                For Each dRenglon In dtTmp.Rows
                     ' Tender 'b' rows are split by sign. Negative amounts count as cash in and
                     ' positive amounts as cash out. For example, -50 and +20 give decEntEfec -50
                     ' and decSalEfec 20.
@@ -229,20 +229,20 @@ Partial Module VarGenReps
 
                 If dRenglones.Length <> 0 Then
 
-                    dtTmpCancels = dtOrderTransactions.Clone
+                    dtTmp = dtOrderTransactions.Clone
                     For Each drTmp In dRenglones
-                        dtTmpCancels.ImportRow(drTmp)
+                        dtTmp.ImportRow(drTmp)
                     Next
 
                     ' Voided lines and lines with NewDay "f" are excluded from group totals.
-                    oTotV = dtTmpCancels.Compute("Sum(Amount)", "Void Not Like 'V' AND NewDay Not Like 'f'")
+                    oTotV = dtTmp.Compute("Sum(Amount)", "Void Not Like 'V' AND NewDay Not Like 'f'")
                     If IsDBNull(oTotV) Then
                         decImporte = 0
                     Else
                         decImporte = oTotV
                     End If
 
-                    oTotV = dtTmpCancels.Compute("Sum(Quantity)", "Void Not Like 'V' AND NewDay Not Like 'f'")
+                    oTotV = dtTmp.Compute("Sum(Quantity)", "Void Not Like 'V' AND NewDay Not Like 'f'")
                     If IsDBNull(oTotV) Then
                         decCantidad = 0
                     Else
@@ -297,19 +297,19 @@ Partial Module VarGenReps
 
                 If dRenglones.Length <> 0 Then
 
-                    dtTmpCancels = dtOrderTransactions.Clone
+                    dtTmp = dtOrderTransactions.Clone
                     For Each dRow In dRenglones
-                        dtTmpCancels.ImportRow(dRow)
+                        dtTmp.ImportRow(dRow)
                     Next
 
-                    oTotV = dtTmpCancels.Compute("Sum(Amount)", "Void Not Like 'V' AND NewDay Not Like 'f'")
+                    oTotV = dtTmp.Compute("Sum(Amount)", "Void Not Like 'V' AND NewDay Not Like 'f'")
                     If IsDBNull(oTotV) Then
                         decImporte = 0
                     Else
                         decImporte = oTotV
                     End If
 
-                    oTotV = dtTmpCancels.Compute("Sum(Quantity)", "Void Not Like 'V' AND NewDay Not Like 'f'")
+                    oTotV = dtTmp.Compute("Sum(Quantity)", "Void Not Like 'V' AND NewDay Not Like 'f'")
                     If IsDBNull(oTotV) Then
                         decCantidad = 0
                     Else
@@ -419,7 +419,7 @@ Partial Module VarGenReps
 
             Next
 
-            strNMCR = String.Empty
+            strFiltroOtros = String.Empty
             For Each drNew In dtRep08Recep.Rows
                 ' 00000 rows get no amount but survive the later filter.
                 If drNew.Item("aPlus") = "00000" Then
@@ -439,21 +439,21 @@ Partial Module VarGenReps
 
                     If dRenglones.Length <> 0 Then
 
-                        dtTmpCancels = dtOrderTransactions.Clone
+                        dtTmp = dtOrderTransactions.Clone
                         For Each dRenglon In dRenglones
-                            dtTmpCancels.ImportRow(dRenglon)
+                            dtTmp.ImportRow(dRenglon)
                         Next
 
                         ' Only positive amounts and quantities are counted, and tender 'b' cash
                         ' movements are excluded.
-                        oTotV = dtTmpCancels.Compute("Sum(Amount)", "Void Not Like 'V' AND NewDay Not Like 'f' AND Amount > '0' AND TenderCode <> 'b'")
+                        oTotV = dtTmp.Compute("Sum(Amount)", "Void Not Like 'V' AND NewDay Not Like 'f' AND Amount > '0' AND TenderCode <> 'b'")
                         If IsDBNull(oTotV) Then
                             decImporte = 0
                         Else
                             decImporte = oTotV
                         End If
 
-                        oTotV = dtTmpCancels.Compute("Sum(Quantity)", "Void Not Like 'V' AND NewDay Not Like 'f' AND Quantity > '0' AND TenderCode <> 'b'")
+                        oTotV = dtTmp.Compute("Sum(Quantity)", "Void Not Like 'V' AND NewDay Not Like 'f' AND Quantity > '0' AND TenderCode <> 'b'")
                         If IsDBNull(oTotV) Then
                             decCantidad = 0
                         Else
@@ -491,48 +491,48 @@ Partial Module VarGenReps
                         ' "Void <> 'V' AND PLU like '9%' AND PLU not like '91102%' AND PLU not
                         ' like '91101%'". So "Otros" collects 9-prefixed amounts that no listed
                         ' receipt row claimed.
-                        strNMCR = " AND PLU not like '" & drNew.Item("aPlus") & "%' " & strNMCR
+                        strFiltroOtros = " AND PLU not like '" & drNew.Item("aPlus") & "%' " & strFiltroOtros
 
                     End If
                 End If
             Next
 
-            strNMCR = "Void <> 'V' AND PLU like '9%' " & strNMCR
+            strFiltroOtros = "Void <> 'V' AND PLU like '9%' " & strFiltroOtros
 
-            oTotV = dtOrderTransactions.Compute("Sum(Amount)", strNMCR)
+            oTotV = dtOrderTransactions.Compute("Sum(Amount)", strFiltroOtros)
             If IsDBNull(oTotV) Then
-                decCtaPorCobrar = 0
+                decOtros = 0
             Else
-                decCtaPorCobrar = oTotV
+                decOtros = oTotV
 
             End If
 
             ' The quantity sum goes into aCan of "Otros".
-            oTotV = dtOrderTransactions.Compute("Sum(Quantity)", strNMCR)
+            oTotV = dtOrderTransactions.Compute("Sum(Quantity)", strFiltroOtros)
             If IsDBNull(oTotV) Then
-                decDllsCtaPorCobrar = 0
+                decCanOtros = 0
             Else
-                decDllsCtaPorCobrar = oTotV
+                decCanOtros = oTotV
             End If
 
             ' Cash in and cash out are folded into "Otros". With 300 in other tenders, decEntEfec
             ' -50 and decSalEfec 20, the result is 300 + (-50) - 20 = 230.
-            decCtaPorCobrar = (decCtaPorCobrar + decEntEfec) - decSalEfec
+            decOtros = (decOtros + decEntEfec) - decSalEfec
 
-            If decCtaPorCobrar <> 0 Then
+            If decOtros <> 0 Then
 
                 drNew = dtRep08Recep.NewRow
 
                 drNew.Item("aOrd") = intRen
                 drNew.Item("aDes") = "Otros"
-                drNew.Item("aCan") = decDllsCtaPorCobrar
-                drNew.Item("aImp") = decCtaPorCobrar
+                drNew.Item("aCan") = decCanOtros
+                drNew.Item("aImp") = decOtros
 
                 dtRep08Recep.Rows.Add(drNew)
                 intRen = intRen + 1
 
                 ' "Otros" joins the collected total only when it is non-zero.
-                decTot = decTot + decCtaPorCobrar
+                decTot = decTot + decOtros
 
             End If
 

@@ -13,24 +13,24 @@ Partial Module VarGenReps
         Try
             If mBolSKUdb Then
                 Dim regKey As String = "SOFTWARE\ODBC\ODBC.INI\SKUdb"
-                Dim regkeyx As Microsoft.Win32.RegistryKey
-                regkeyx = My.Computer.Registry.CurrentUser.OpenSubKey(regKey)
+                Dim regSKUdb As Microsoft.Win32.RegistryKey
+                regSKUdb = My.Computer.Registry.CurrentUser.OpenSubKey(regKey)
                 dtSKUdb = New DataTable
                 dtSKUDec = New DataTable
 
                 ' Without the SKUdb DSN under the current user, the product database is not used.
-                If Not regkeyx Is Nothing Then
-                    regkeyx.Close()
-                    Dim strConnectionx As String
-                    strConnectionx = "dsn=SKUdb;uid=<user>;pwd=<password>;"
-                    Dim quercSKU As String = "SELECT [SKU_INDEX],CONVERT(VARCHAR(MAX),SKU_Record,2),[ID_INDEX] FROM dbo.SKU2 Where SKU_INDEX like '12%'"
-                    Dim adapterx As OdbcDataAdapter
-                    Dim connxx As New OdbcConnection(strConnectionx)
+                If Not regSKUdb Is Nothing Then
+                    regSKUdb.Close()
+                    Dim strConnection As String
+                    strConnection = "dsn=SKUdb;uid=<user>;pwd=<password>;"
+                    Dim strQuerySKU As String = "SELECT [SKU_INDEX],CONVERT(VARCHAR(MAX),SKU_Record,2),[ID_INDEX] FROM dbo.SKU2 Where SKU_INDEX like '12%'"
+                    Dim adapter As OdbcDataAdapter
+                    Dim conn As New OdbcConnection(strConnection)
                     Try
-                        connxx.Open()
-                        adapterx = New OdbcDataAdapter(quercSKU, connxx)
-                        adapterx.Fill(dtSKUdb)
-                        connxx.Close()
+                        conn.Open()
+                        adapter = New OdbcDataAdapter(strQuerySKU, conn)
+                        adapter.Fill(dtSKUdb)
+                        conn.Close()
 
                         '' Llena el datatable descomprimiendo el SKU_Record
                         fillSKUDatatable(dtSKUdb)
@@ -40,8 +40,8 @@ Partial Module VarGenReps
                         MsgBox(ex2.Message)
                         bolUsingSKUdb = False
                     Finally
-                        connxx.Close()
-                        connxx.Dispose()
+                        conn.Close()
+                        conn.Dispose()
                     End Try
                 End If
             End If
@@ -86,7 +86,7 @@ Partial Module VarGenReps
 
             ' Rows with zero quantity are dropped. The rest are grouped by UPC, with quantity and
             ' amount summed; one row of each group supplies the description and tax code.
-            Dim top10 = From dtRows In dtOrderTransactions.AsEnumerable
+            Dim ventasUPC = From dtRows In dtOrderTransactions.AsEnumerable
             Where DoComPare(DirectCast(dtRows(4), Decimal), 0) <> 0 And
             DirectCast(dtRows(8), String) Like mStrMeseroNum
             Group dtRows By UPC = DirectCast(dtRows(1), String) Into grpDesc = Group
@@ -94,7 +94,7 @@ Partial Module VarGenReps
                    upcSum = grpDesc.Sum(Function(dtRows) DirectCast(dtRows(5), Decimal)),
                    upcDesc = grpDesc.First()
 
-            For Each Items In top10
+            For Each Items In ventasUPC
 
                 ' Sales and returns of one UPC can cancel out, for example +2 and -2, giving zero.
                 ' Such groups are left out of the report, and this also keeps the average price

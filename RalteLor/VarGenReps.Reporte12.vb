@@ -308,7 +308,7 @@ Partial Module VarGenReps
             For Each rw In odr
                 odt.ImportRow(rw)
             Next
-            Dim decTotPropinaLocal As Decimal, decIvaLocal As Decimal
+            Dim decIvaLinea As Decimal, decTasaIva As Decimal
             For Each rwd In odt.Rows
                 ' Transactions are tied to an account by RecPointerExt followed by RecPointer.
                 strFilter = "LastTransPointer = '" & rwd("RecPointerExt") & rwd("RecPointer") & "'"
@@ -323,12 +323,12 @@ Partial Module VarGenReps
                     ' The tax rate is a percentage in column 1. An unknown TaxCode adds no tax.
                     ' Example: 200 at 16 adds 32.
                     If idxTax.TryGetValue(rwodr("TaxCode"), rwPlu) Then
-                        decIvaLocal = CDec(rwPlu(1))
+                        decTasaIva = CDec(rwPlu(1))
                     Else
-                        decIvaLocal = Nothing
+                        decTasaIva = Nothing
                     End If
-                    decTotPropinaLocal = (rwodr("Amount") * (decIvaLocal / 100))
-                    decRep12TotAbiertoIva += decTotPropinaLocal
+                    decIvaLinea = (rwodr("Amount") * (decTasaIva / 100))
+                    decRep12TotAbiertoIva += decIvaLinea
                 Next
 
             Next

@@ -132,11 +132,11 @@ Partial Module VarGenReps
 
         Dim itmes05 As Decimal
 
-        Dim mWithTrans() As Decimal
-        ReDim mWithTrans(4)
+        Dim decImportes() As Decimal
+        ReDim decImportes(4)
 
-        Dim mNoTrans() As Decimal
-        ReDim mNoTrans(4)
+        Dim decCantidades() As Decimal
+        ReDim decCantidades(4)
 
         Dim mValue As Object
 
@@ -193,9 +193,8 @@ Partial Module VarGenReps
                                     itmes05 = mValue
                                 End If
 
-                                ' mWithTrans accumulates amount and mNoTrans accumulates quantity,
-                                ' one slot per type.
-                                mWithTrans(iPl) += itmes05
+                                ' One slot per type, in both arrays.
+                                decImportes(iPl) += itmes05
 
                                 mValue = ldTransMvto.Compute("Sum(Quantity)", "Void Not Like 'V' AND PLU Not Like '9%' AND St = '1'")
                                 If IsDBNull(mValue) Then
@@ -204,7 +203,7 @@ Partial Module VarGenReps
                                     itmes05 = mValue
                                 End If
 
-                                mNoTrans(iPl) += itmes05
+                                decCantidades(iPl) += itmes05
                                 bolSW = True
 
                                 Exit For
@@ -222,7 +221,7 @@ Partial Module VarGenReps
                             itmes05 = mValue
                         End If
 
-                        mWithTrans(4) += itmes05
+                        decImportes(4) += itmes05
 
                         mValue = ldTransMvto.Compute("Sum(Quantity)", "Void Not like 'V' AND PLU Not Like '9%' AND St = '1'")
                         If IsDBNull(mValue) Then
@@ -231,7 +230,7 @@ Partial Module VarGenReps
                             itmes05 = mValue
                         End If
 
-                        mNoTrans(4) += itmes05
+                        decCantidades(4) += itmes05
                     End If
 
                 End If
@@ -241,10 +240,10 @@ Partial Module VarGenReps
             ' Folds the unmatched slot into slot 0, and the zero check below then hides the
             ' emptied slot.
             If mBolOtros Then
-                mWithTrans(0) += mWithTrans(4)
-                mNoTrans(0) += mNoTrans(4)
-                mNoTrans(4) = 0
-                mWithTrans(4) = 0
+                decImportes(0) += decImportes(4)
+                decCantidades(0) += decCantidades(4)
+                decCantidades(4) = 0
+                decImportes(4) = 0
             End If
 
             '--- Para Registros Sin Transacciones
@@ -262,18 +261,18 @@ Partial Module VarGenReps
             For iDes As Integer = 0 To 4
                 ' With mBolOtros, types whose amount is zero are left out; otherwise all five rows
                 ' always appear.
-                If mBolOtros And mWithTrans(iDes) = 0 Then
+                If mBolOtros And decImportes(iDes) = 0 Then
                 Else
                     dr05 = tblRep05.NewRow
 
                     dr05("aDes") = arrTipoDesc(iDes)
-                    dr05("aCan") = mNoTrans(iDes)
-                    dr05("aImp") = mWithTrans(iDes)
+                    dr05("aCan") = decCantidades(iDes)
+                    dr05("aImp") = decImportes(iDes)
                     If itmVal = 0 Then
                         dr05("aPor") = 0
                     Else
                         ' Share in percent of all valid sales, e.g. 250 of 1000 gives 25.
-                        dr05("aPor") = (Decimal.Divide(mWithTrans(iDes), itmVal) * 100)
+                        dr05("aPor") = (Decimal.Divide(decImportes(iDes), itmVal) * 100)
                     End If
                     tblRep05.Rows.Add(dr05)
                 End If
@@ -304,11 +303,11 @@ Partial Module VarGenReps
 
         Dim itmes06 As Decimal
 
-        Dim mWithTrans() As Decimal
-        ReDim mWithTrans(24)
+        Dim decImportes() As Decimal
+        ReDim decImportes(24)
 
-        Dim mNoTrans() As Decimal
-        ReDim mNoTrans(24)
+        Dim decCantidades() As Decimal
+        ReDim decCantidades(24)
 
         Dim mValue As Object
 
@@ -362,7 +361,7 @@ Partial Module VarGenReps
                 Else
                     itmes06 = mValue
                 End If
-                mWithTrans(iHr) += itmes06
+                decImportes(iHr) += itmes06
 
                 mValue = dt06.Compute("Sum(Quantity)", "Void Not Like 'V' AND PLU Not Like '9%' AND St = '1'")
                 If IsDBNull(mValue) Then
@@ -370,16 +369,16 @@ Partial Module VarGenReps
                 Else
                     itmes06 = mValue
                 End If
-                mNoTrans(iHr) += itmes06
+                decCantidades(iHr) += itmes06
 
                 dr06 = tblRep06.NewRow
                 dr06("aNom") = strIt06
-                dr06("aCan") = mNoTrans(iHr)
-                dr06("aImp") = mWithTrans(iHr)
+                dr06("aCan") = decCantidades(iHr)
+                dr06("aImp") = decImportes(iHr)
                 If itmVal06 = 0 Then
                     dr06("aPor") = 0
                 Else
-                    dr06("aPor") = (Decimal.Divide(mWithTrans(iHr), itmVal06) * 100)
+                    dr06("aPor") = (Decimal.Divide(decImportes(iHr), itmVal06) * 100)
                 End If
                 tblRep06.Rows.Add(dr06)
             Next

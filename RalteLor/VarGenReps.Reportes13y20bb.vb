@@ -6,7 +6,7 @@ Partial Module VarGenReps
 #Region "1. Ventas por Mesero (Reporte 13)"
     Public Function CalculaReporte13(Optional ByVal strd As String = "0", Optional ByVal strServerName As String = "localhost", Optional ByVal bolLocal As Boolean = True, Optional ByVal bolBK As Boolean = False, Optional ByVal strBKDate As String = "01012001") As System.Data.DataTable
         Dim rowPosBEmp As Object
-        Dim decTotalSin As Decimal, decTotal As Decimal, decOrdenPar As Decimal
+        Dim decTotalSin As Decimal, decTotal As Decimal, decCantidad As Decimal
         Dim strEmp As String, objSuma
         Dim tbOrdena As New DataTable
         Dim strOrdena As String = String.Empty
@@ -42,16 +42,16 @@ Partial Module VarGenReps
             End If
             objSuma = dtOrderTransactions.Compute("Sum(Quantity)", "(PLU NOT like '9%' AND " & strOrdena & " like '" & Replace(strEmp, "'", "''") & "' AND Void <> 'V' AND St = '1')")
             If IsDBNull(objSuma) Then
-                decOrdenPar = 0
+                decCantidad = 0
             Else
-                decOrdenPar = CDec(objSuma)
+                decCantidad = CDec(objSuma)
             End If
             ' Staff with no positive sales get no row.
             If decTotal > 0 Then
                 Dim row As DataRow
                 row = tbOrdena.NewRow
                 row("aNom") = rowPosBEmp("numEmp") & " " & rowPosBEmp("Short")
-                row("aCan") = decOrdenPar
+                row("aCan") = decCantidad
                 row("aImp") = decTotal
                 If decTotalSin = 0 Then
                     row("aPor") = 0
@@ -78,8 +78,8 @@ Partial Module VarGenReps
         Dim tbMovPagosCap As New DataTable
         Dim query As DataRow()
         Dim tbCapturaPay As DataTable
-        Dim rowbB As Object
-        Dim strWhereDown As String
+        Dim rowPago As Object
+        Dim strWhere As String
         Dim objSuma As Object
         tbMovPagosCap.Columns.Add("aOrd", GetType(Integer))
         tbMovPagosCap.Columns.Add("aFol", GetType(String))
@@ -106,29 +106,29 @@ Partial Module VarGenReps
                 decRep12TotCobrado = CDec(objSuma)
             End If
 
-            strWhereDown = "CurrentServer = '" & Replace(mStrCajeroNum, "'", "''") & "' AND PLU Like '9%' AND Void <> 'V' AND St = '1' AND Amount > 0 AND TenderCode <> 'b'"
-            query = dtOrderTransactions.Select(strWhereDown, "PLU ASC")
+            strWhere = "CurrentServer = '" & Replace(mStrCajeroNum, "'", "''") & "' AND PLU Like '9%' AND Void <> 'V' AND St = '1' AND Amount > 0 AND TenderCode <> 'b'"
+            query = dtOrderTransactions.Select(strWhere, "PLU ASC")
             ' CopyToDataTable throws on an empty sequence. With no matches the loop runs over an
             ' empty table instead.
             If (query.Length > 0) Then
                 tbCapturaPay = query.CopyToDataTable()
             End If
-            For Each rowbB In tbCapturaPay.Rows
+            For Each rowPago In tbCapturaPay.Rows
                 Dim row As DataRow
                 row = tbMovPagosCap.NewRow
                 ' When LastTransPointer has no order record, aFol stays DBNull, and such rows sort
                 ' first.
-                If idxOrd.TryGetValue(CStr(rowbB("LastTransPointer")), rwPlu) Then row("aFol") = rwPlu(dtOrderRecs.Columns("Folio10").Ordinal).ToString.Trim
-                row("aCta") = rowbB("Order")
-                row("aHor") = rowbB("Time")
+                If idxOrd.TryGetValue(CStr(rowPago("LastTransPointer")), rwPlu) Then row("aFol") = rwPlu(dtOrderRecs.Columns("Folio10").Ordinal).ToString.Trim
+                row("aCta") = rowPago("Order")
+                row("aHor") = rowPago("Time")
                 ' Characters 3 and 4 of Date give the day. A shorter or non-numeric value throws
                 ' and ends in the Catch below.
-                row("aDia") = CInt(rowbB("Date").ToString.Substring(2, 2))
-                row("aLoc") = rowbB("Location")
-                If idxEmp.TryGetValue(CStr(rowbB("PrimaryServer")), rwPlu) Then
+                row("aDia") = CInt(rowPago("Date").ToString.Substring(2, 2))
+                row("aLoc") = rowPago("Location")
+                If idxEmp.TryGetValue(CStr(rowPago("PrimaryServer")), rwPlu) Then
                     row("aNma") = rwPlu(1).ToString.Trim
                 End If
-                row("aCar") = rowbB("Amount")
+                row("aCar") = rowPago("Amount")
                 tbMovPagosCap.Rows.Add(row)
             Next
             If tbMovPagosCap.Rows.Count > 0 Then

@@ -206,18 +206,18 @@ Partial Module VarGenReps
             ' zero.
             If Not LoadOrderQue(strd, strServerName, bolLocal, bolBK, strBKDate) Then Return dt
 
-            Dim dblPlusQty(8) As Decimal
-            Dim dblPlusSum(8) As Decimal
-            Dim mblSalesTotal As Decimal
+            Dim decPlusQty(8) As Decimal
+            Dim decPlusSum(8) As Decimal
+            Dim decTotalVentas As Decimal
             Dim aNewRow As DataRow, aDataRows() As DataRow
 
             ' This is the denominator for each category's share. Lines whose PLU starts with 9 are
             ' not sales and are left out.
             Dim res As Object = dtOrderTransactions.Compute("Sum(Amount)", "(PLU NOT LIKE '9%' AND Void <> 'V' AND St = '1')")
             If IsDBNull(res) Then
-                mblSalesTotal = 0
+                decTotalVentas = 0
             Else
-                mblSalesTotal = CDec(res)
+                decTotalVentas = CDec(res)
             End If
 
             ' Categories are the first digit of the PLU, 1 to 8. Index 0 of the arrays is never
@@ -225,15 +225,15 @@ Partial Module VarGenReps
             For i = 1 To 8
                 res = dtOrderTransactions.Compute("Sum(Amount)", "(PLU LIKE '" & i & "%' AND Void <> 'V' AND St = '1')")
                 If IsDBNull(res) Then
-                    dblPlusSum(i) = 0
+                    decPlusSum(i) = 0
                 Else
-                    dblPlusSum(i) = CDec(res)
+                    decPlusSum(i) = CDec(res)
                 End If
                 res = dtOrderTransactions.Compute("Sum(Quantity)", "(PLU LIKE '" & i & "%' AND Void <> 'V' AND St = '1')")
                 If IsDBNull(res) Then
-                    dblPlusQty(i) = 0
+                    decPlusQty(i) = 0
                 Else
-                    dblPlusQty(i) = CDec(res)
+                    decPlusQty(i) = CDec(res)
                 End If
 
                 aNewRow = dt.NewRow
@@ -244,17 +244,17 @@ Partial Module VarGenReps
                     ' An unnamed category is listed under its digit only when its quantity is not
                     ' zero.
                     aNewRow("aNom") = i
-                    If dblPlusQty(i) = 0 Then Continue For
+                    If decPlusQty(i) = 0 Then Continue For
                 End If
 
                 aNewRow("aOrd") = i
-                aNewRow("aCan") = dblPlusQty(i)
-                aNewRow("aImp") = dblPlusSum(i)
-                If mblSalesTotal = 0 Then
+                aNewRow("aCan") = decPlusQty(i)
+                aNewRow("aImp") = decPlusSum(i)
+                If decTotalVentas = 0 Then
                     aNewRow("aPor") = 0
                 Else
                     ' E.g. a category summing 250 out of a 1,000 total gets 25.
-                    aNewRow("aPor") = (dblPlusSum(i) / mblSalesTotal) * 100
+                    aNewRow("aPor") = (decPlusSum(i) / decTotalVentas) * 100
                 End If
                 dt.Rows.Add(aNewRow)
             Next
@@ -263,9 +263,9 @@ Partial Module VarGenReps
             res = dtOrderTransactions.Compute("Sum(Amount)", "PLU NOT LIKE '9%' AND Void <> 'V' AND NewDay = 'f'")
 
             If IsDBNull(res) Then
-                mblSalesTotal = 0
+                decTotalVentas = 0
             Else
-                mblSalesTotal = CDec(res)
+                decTotalVentas = CDec(res)
             End If
             res = dtOrderRecs.Compute("Sum(Charges)", "St = '1'")
             If IsDBNull(res) Then
@@ -274,7 +274,7 @@ Partial Module VarGenReps
                 ' The closed total is the charges of St '1' records minus the amount of non-9
                 ' lines not flagged NewDay. For example, charges of 1,200 and such lines of 1,000
                 ' give 200.
-                decRep01TotCerrado = CDec(res - mblSalesTotal)
+                decRep01TotCerrado = CDec(res - decTotalVentas)
             End If
             res = dtOrderRecs.Compute("Sum(Tax)", "St = '1'")
             If IsDBNull(res) Then
@@ -407,18 +407,18 @@ Partial Module VarGenReps
             ' This query is deferred, so it is filtered and grouped again on each For Each below;
             ' mStrMeseroNum and the tables must not change between the two passes, or the shares
             ' will not match the total.
-            Dim cocinaRep02 = From elOrden In dtOrderTransactions.AsEnumerable
+            Dim plusRep02 = From elOrden In dtOrderTransactions.AsEnumerable
                                 Where GetMeseroOrAllMeseros(elOrden.Field(Of String)("CurrentServer")) = mStrMeseroNum AndAlso elOrden.Field(Of String)("PLU").StartsWith("9") = False AndAlso elOrden.Field(Of String)("Void") <> "V" AndAlso elOrden.Field(Of String)("St") = "1"
                                 Group elOrden By PLU = elOrden.Field(Of String)("PLU") Into pluSum = Sum(elOrden.Field(Of Decimal)("Amount")), pluQuantity = Sum(elOrden.Field(Of Decimal)("Quantity"))
 
-            For Each elPlu In cocinaRep02
+            For Each elPlu In plusRep02
                 ' The total includes groups with zero quantity that are skipped below, so the
                 ' listed shares may not add to 100.
                 mTotSum += elPlu.pluSum
             Next
 
             'Generando la tabla destino
-            For Each elPlu In cocinaRep02
+            For Each elPlu In plusRep02
 
                 ' Si la cantidad es diferente de cero, se inserta el elemento sino no se inserta. 
 

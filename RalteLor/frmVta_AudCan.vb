@@ -5,7 +5,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports System.Data.OleDb
 Public Class frmVta_AudCan
 
-    Private Sub frmVta_AudCta_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVta_AudCan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

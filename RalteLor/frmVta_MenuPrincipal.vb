@@ -281,8 +281,8 @@ Public Class frmVta_MenuPrincipal
         intSel = 4
         Carga_Botones()
 
-        Dim frmLas As New frmVta_AudCan
-        frmLas.ShowDialog()
+        Dim frmAudCan As New frmVta_AudCan
+        frmAudCan.ShowDialog()
 
         Cursor.Current = Cursors.WaitCursor
         rep = "04"
@@ -351,7 +351,7 @@ Public Class frmVta_MenuPrincipal
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub btn08Esp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn09.Click
+    Private Sub btn09_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn09.Click
         ' This handler does not repaint the buttons, so the red highlight moves only at the next
         ' Carga_Botones.
         intSel = 9
