@@ -13,15 +13,12 @@ Partial Module VarGenReps
         ' collects the "Otros" catch-all amounts.
         Dim strSales(20) As String
         Dim strQuantity(20) As String
-        Dim strQuantityAnt(20) As String
         Dim strImporte(20) As String
         Dim strAnterior(20) As String
-        Dim strAdj(20) As String
         Dim strAdjPlus(20) As String
         Dim strAdjQ(20) As String
         Dim strAdjImp(20) As String
         Dim strAdjAnt(20) As String
-        Dim strRec(20) As String
         Dim strRecPlus(20) As String
         Dim strRecQ(20) As String
         Dim strRecImp(20) As String

@@ -11,7 +11,6 @@ Partial Module VarGenReps
         End If
 
         Dim decTot As Decimal = 0
-        Dim bolFirstTime As Boolean = False
         Dim dRenglones As DataRow()
         Dim intRen As Integer = 0
 

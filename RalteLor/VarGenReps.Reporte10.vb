@@ -17,10 +17,8 @@ Partial Module VarGenReps
         ' sales PLUs that match no group. The group tables must therefore hold at most 20 rows.
         ' The arrays start as Nothing, and the table-building loops below turn Nothing into 0.
         Dim arrayDescsPlus(20) As String
-        Dim arrayCantidadesPlus(20) As String
         Dim arrayCantidadesCan(20) As String
         Dim arrayImportesPlus(20) As String
-        Dim arrayPoresPlus(20) As String
 
         Dim arrayDescsMin(20) As String
         Dim arrayCantidadesAjsMin(20) As String
@@ -32,10 +30,6 @@ Partial Module VarGenReps
         Dim arrayImportesRecMinAnt(20) As String
 
         Dim arrayImportesPlusAnt(20) As String
-        Dim arrayImportesMinAnt(20) As String
-        Dim arrayImportesMinRecAnt(20) As String
-        Dim arrayCantidadesCanAnt(20) As String
-        Dim arrayPoresPlusAnt(20) As String
 
         Dim bolPluFound As Boolean = False
         Dim intArrayPos As Integer = 0

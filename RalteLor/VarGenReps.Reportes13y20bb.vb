@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Imports System.Data.SqlClient
 Partial Module VarGenReps
 
-#Region "1. Ventas por Mesero (Reporte 13)"
+#Region "Ventas por Mesero (Reporte 13)"
     Public Function CalculaReporte13(Optional ByVal strd As String = "0", Optional ByVal strServerName As String = "localhost", Optional ByVal bolLocal As Boolean = True, Optional ByVal bolBK As Boolean = False, Optional ByVal strBKDate As String = "01012001") As System.Data.DataTable
         Dim rowPosBEmp As Object
         Dim decTotalSin As Decimal, decTotal As Decimal, decCantidad As Decimal

@@ -12,8 +12,6 @@ Public Class frmVta_MenuPrincipal
     Dim strArch As String = Mid(CurDir, 1, 2) & "\ContosoDocs\CnfVta.dat"
     Dim objStreamReader As StreamReader
     Dim objDesencriptado As Object
-    Dim objStreamWriter As StreamWriter
-    Dim objEncriptado As Object
     Dim FuncCls As New EncDecMD5
     Private frmPsw As New frmVta_Password
     Dim strPF As String
@@ -38,7 +36,6 @@ Public Class frmVta_MenuPrincipal
     Dim strDes As String
     Dim strEys As String
     Dim strSku As String
-    Dim strCmbSku As String
     Dim strPropMro As String
     Dim strTitPro As String
 
