@@ -11,7 +11,7 @@ Partial Public Class frmCfg_ConfigurarRep05
     Private ReadOnly strGrupos() As String = {"Sales", "Adjustments", "Receipts"}
     Private Const strArchivo As String = "Rep05.xml"
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCfg_ConfigurarRep05_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not File.Exists(strArchivo) Then Exit Sub
         Dim ds As New DataSet
         ds.ReadXml(strArchivo)
